@@ -49,7 +49,7 @@ Public Class frmEVRILIXPrijava
                                     Exit Sub
                                 End If
                             End If
-                            putD = strDIR & "\OBD" & Val(T0.Text) & ".MDB"
+                            putD = strDIR & IO.Path.DirectorySeparatorChar & "OBD" & Val(T0.Text) & ".mdb"
                             If Not IO.File.Exists(putD) Then
                                 MsgBox("Ne posotoji baza podataka za zadatu godinu !", vbInformation, "Obavestenje")
                                 Exit Sub
@@ -75,7 +75,7 @@ Public Class frmEVRILIXPrijava
                     Case "T2"
                         If StojiNaTB.Text = "" Then
                             StojiNaTB.Focus()
-                        Else : Prov()
+                        ElseIf Prov() Then
                             T2.Enabled = False
                             cmdOK.Enabled = True
                             cmdOK.Focus()
@@ -96,7 +96,7 @@ Public Class frmEVRILIXPrijava
         End Select
     End Sub
 
-    Private Sub Prov()
+    Private Function Prov() As Boolean
         Dim myTable As New DataTable
         strSQL = "SELECT * FROM EVRILIXUser WHERE Korisnik = '" & Replace(T1.Text, "'", "''") & "'"
         CitajTabelu(myTable, strSQL, " ")
@@ -118,9 +118,10 @@ Public Class frmEVRILIXPrijava
                 vstrKORISNIK = T1.Text
                 NovGodina.Enabled = True
                 cmdKorisnik.Enabled = True
+                Prov = True
             End If
         End If
-    End Sub
+    End Function
 
     Private Sub T1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles T0.Leave, T1.Leave, T2.Leave
         StojiNaTB.BackColor = Color.White
@@ -137,7 +138,7 @@ Public Class frmEVRILIXPrijava
             MsgBox("NESTO NE VALJA U PUTU DO BAZE PODATAKA !", MsgBoxStyle.Information, "Obavestenje")
             Exit Sub
         End If
-        putDn = strDIR & "\OBD" & Val(T0.Text) & ".mdb"
+        putDn = strDIR & IO.Path.DirectorySeparatorChar & "OBD" & Val(T0.Text) & ".mdb"
         If IO.File.Exists(putDn) Then
             MsgBox("GODINA koju zelite da otvorite VEC POSTOJI !", vbInformation, "Obavestenje")
             Exit Sub
@@ -214,11 +215,11 @@ Public Class frmEVRILIXPrijava
         Dim lengthint As Integer
         Dim Swapstring As String
 
-        strDIR = "c:\evrilix"
+        strDIR = My.Settings.PutDoBaze
         TSPut.Text = strDIR
 
         Tekst = ".mdb"
-        Put = "\OBD"
+        Put = IO.Path.DirectorySeparatorChar & "OBD"
 
         Dim FileArray As Array
         FileArray = System.IO.Directory.GetFileSystemEntries(strDIR)

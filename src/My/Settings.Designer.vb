@@ -35,6 +35,15 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("data")>  _
+        Public ReadOnly Property PutDoBaze() As String
+            Get
+                Return CType(Me("PutDoBaze"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
