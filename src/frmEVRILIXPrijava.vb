@@ -236,6 +236,7 @@ Public Class frmEVRILIXPrijava
                 End If
             End If
         Next
+        ListBox1.Sorted = False
         Dim I As Integer = 0
         lengthint = ListBox1.Items.Count - 1
         For I = 0 To lengthint

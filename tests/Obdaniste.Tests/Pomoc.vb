@@ -44,9 +44,9 @@ Public MustInherit Class Pomoc
     End Sub
 
     ''' <summary>The first column of each row of a query, as text joined by "|".</summary>
-    Protected Function Citaj(ByVal upit As String, Optional ByVal baza As String = Nothing) As String
+    Protected Function Citaj(ByVal upit As String, Optional ByVal datoteka As String = Nothing) As String
         Dim redovi As New List(Of String)
-        Using veza As New SqliteConnection("Data Source=" & If(baza, Baza))
+        Using veza As New SqliteConnection("Data Source=" & If(datoteka, Baza))
             veza.Open()
             Using cmd As New SqliteCommand(upit, veza), r As SqliteDataReader = cmd.ExecuteReader()
                 While r.Read()

@@ -36,4 +36,51 @@ Public Class PrijavaTests
         Assert.False(prijava.cmdOK.Enabled)
         Assert.True(prijava.T2.Enabled)
     End Sub
+
+    <Fact>
+    Public Sub Year_list_shows_only_year_files_and_Esc_closes()
+        For Each ime As String In New String() {"OBD2025.mdb", "OBD2024.txt", "stari.mdb", "OBDxx.mdb", "XOBD2023.mdb"}
+            IO.File.Copy(Baza, IO.Path.Combine(Folder, "data", ime))
+        Next
+        Dim prijava As frmEVRILIXPrijava = Prikazi(Forms.frmEVRILIXPrijava)
+        Assert.Equal(New Object() {CStr(Today.Year), "2025"}, prijava.ListBox1.Items.Cast(Of Object).ToArray())
+        Assert.Equal(CStr(Today.Year), prijava.T0.Text)
+        Taster(prijava.T0, Keys.Escape)
+        Assert.True(prijava.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub New_year_copies_the_database_without_entries()
+        Sql("INSERT INTO Cena VALUES (1, 'Mesecna', 100); INSERT INTO Obracun VALUES (26, 3); " &
+            "INSERT INTO Promene VALUES (1, 7, '2026-03-15 00:00:00', 10, 0, 'x')")
+        Dim prijava As frmEVRILIXPrijava = Prikazi(Forms.frmEVRILIXPrijava)
+        Prijavi(prijava, "admin", "admin")
+        Dim poruka As String = Odgovori(U_redu, Sub() prijava.NovGodina.PerformClick())
+        Assert.Contains("PONOVO SE PRIJAVI", poruka)
+        Dim nova As String = IO.Path.Combine(Folder, "data", "OBD" & (Today.Year + 1) & ".mdb")
+        Assert.Equal("0|0", Citaj("SELECT COUNT(*) FROM Obracun UNION ALL SELECT COUNT(*) FROM Promene", nova))
+        Assert.Equal("Mesecna", Citaj("SELECT Naziv FROM Cena", nova))
+        Assert.Equal("1", Citaj("SELECT COUNT(*) FROM Promene"))
+        Assert.False(Prijavljen)
+    End Sub
+
+    <Fact>
+    Public Sub Users_are_added_changed_and_deleted()
+        Dim prijava As frmEVRILIXPrijava = Prikazi(Forms.frmEVRILIXPrijava)
+        Prijavi(prijava, "admin", "admin")
+        Dim posleUpisa As String = Nothing
+        Odgovori(Sub(f)
+                     Dim korisnici As frmKorisnik = f
+                     Dim tabela As DataTable = korisnici.DataGridView1.DataSource
+                     tabela.Rows.Add("ana", "tajna", 2)
+                     tabela.Rows(0)("Nivo") = 3
+                     korisnici.cmdSnimi.PerformClick()
+                     posleUpisa = Citaj("SELECT Korisnik || ':' || Nivo FROM EVRILIXUser ORDER BY Korisnik")
+                     tabela.Rows(1).Delete()
+                     korisnici.cmdSnimi.PerformClick()
+                     korisnici.cmdKraj.PerformClick()
+                 End Sub, Sub() prijava.cmdKorisnik.PerformClick())
+        Assert.Equal("admin:3|ana:2", posleUpisa)
+        Assert.Equal("admin:3", Citaj("SELECT Korisnik || ':' || Nivo FROM EVRILIXUser"))
+    End Sub
 End Class
