@@ -24,7 +24,7 @@ Public Class frmPrazanBoravak
             Case Keys.F2
                 vintIndexTB = StojiNaTB
                 TRAZI(e)
-                If IzabranaSifra <> 0 Then
+                If Val(IzabranaSifra) <> 0 Then
                     StojiNaTB.Text = IzabranaSifra
                     strSifra_cit = IzabranaSifra
                     VaspitacCit()

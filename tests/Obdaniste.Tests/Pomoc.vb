@@ -74,6 +74,10 @@ Public MustInherit Class Pomoc
     Protected Shared Function Prikazi(Of T As Form)(ByVal forma As T) As T
         forma.Show()
         forma.Activate()
+        Dim rok As Date = Now.AddSeconds(3)
+        Do While Form.ActiveForm IsNot forma AndAlso Now < rok
+            Cekaj()
+        Loop
         Cekaj()
         Return forma
     End Function
