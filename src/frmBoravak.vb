@@ -147,6 +147,7 @@ Public Class frmBoravak
             myTable1.Rows.Add(Red1)
         End If
         myAdapter.Update(myTable1)
+        vbooZapisPostoji = False
     End Sub
     '------------------------------------------------------------------------------------------------
     Private Sub BrisiZapis()
@@ -234,9 +235,9 @@ T1.Leave, T2.Leave, T3.Leave, T4.Leave, T5.Leave
 
     Private Sub cmdBrisi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBrisi.Click
         Dim vvarConf As Short
-        StojiNaTB.Enabled = False
         vvarConf = MsgBox("Da li ste sigurni ?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question + vbDefaultButton2, "Brisanje boravka KOMPLETNOG")
         If vvarConf = 7 Then Exit Sub
+        StojiNaTB.Enabled = False
 
         ' With no WHERE clause, every Boravak row is removed.
         gSQL = "DELETE * FROM Boravak "

@@ -85,8 +85,8 @@ Public Class frmCena
                 End Select
 
                 If vProvera = True Then
-                    ' vbooZapisPostoji is set only by PrikaziZapis and cleared after a delete, so
-                    ' F11 acts only on an entry loaded by the last lookup.
+                    ' vbooZapisPostoji is set only by PrikaziZapis and cleared after a save or a
+                    ' delete, so F11 acts only on the entry the last lookup shows.
                     If vbooZapisPostoji = True Then
                         BrisiZapis()
                         BrisiFormu(0)
@@ -151,6 +151,7 @@ Public Class frmCena
         End With
         If vbooZapisPostoji = False Then myTable1.Rows.Add(Red1)
         myAdapter.Update(myTable1)
+        vbooZapisPostoji = False
         Call NajvecaSifra()
 
     End Sub

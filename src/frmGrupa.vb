@@ -149,6 +149,7 @@ Public Class frmGrupa
 
         If vbooZapisPostoji = False Then myTable1.Rows.Add(Red1)
         myAdapter.Update(myTable1)
+        vbooZapisPostoji = False
 
         ' Must follow Update, because it replaces the contents of myTable1.
         NajvecaSifra()

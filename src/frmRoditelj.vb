@@ -177,6 +177,7 @@ Public Class frmRoditelj
         If vbooZapisPostoji = False Then myTable1.Rows.Add(Red1)
 
         myAdapter.Update(myTable1)
+        vbooZapisPostoji = False
         ' NajvecaSifra reassigns Red1, so nothing after it may treat Red1 as the record row.
         NajvecaSifra()
     End Sub

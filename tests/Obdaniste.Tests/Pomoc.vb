@@ -88,6 +88,18 @@ Public MustInherit Class Pomoc
         Cekaj()
     End Sub
 
+    ''' <summary>
+    ''' Answers the lookup grid: picks row i and presses Enter on it (without DoEvents, which would
+    ''' leave Mono's modal loop waiting once the grid has closed).
+    ''' </summary>
+    Protected Shared Function Izaberi(ByVal i As Integer) As Action(Of Form)
+        Return Sub(f)
+                   Dim grid As DataGridView = DirectCast(f, frmGridF2).DataGridView1
+                   grid.CurrentCell = grid.Rows(i).Cells(0)
+                   GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, New Object() {New KeyEventArgs(Keys.Enter)})
+               End Sub
+    End Function
+
     ''' <summary>Types text into a field and presses Enter on it.</summary>
     Protected Shared Sub Unesi(ByVal polje As TextBox, ByVal tekst As String)
         polje.Text = tekst

@@ -9,7 +9,7 @@ Public Class PrijavaTests
     End Sub
 
     <Fact>
-    Public Sub Login_opens_the_main_window()
+    Public Sub Login_opens_the_main_window_and_its_menu_the_screens()
         Dim glavni As frmGlavni = Forms.frmGlavni
         Odgovori(Sub(f)
                      Dim prijava As frmEVRILIXPrijava = f
@@ -19,6 +19,16 @@ Public Class PrijavaTests
         Assert.True(Prijavljen)
         Assert.True(glavni.Visible)
         Assert.Equal(Baza, IO.Path.GetFullPath(putD))
+        Dim otvorene As New List(Of String)
+        For Each stavka As ToolStripMenuItem In glavni.MenuStrip1.Items
+            If stavka IsNot glavni.mnuKraj Then Odgovori(Sub(f)
+                                                             otvorene.Add(f.Name)
+                                                             f.Close()
+                                                         End Sub, Sub() stavka.PerformClick())
+        Next
+        Assert.Equal("frmCena frmGrupa frmRoditelj frmBoravak frmPromene frmKarticaStampa frmSpisakZ frmStamaFaktura", String.Join(" ", otvorene))
+        glavni.mnuKraj.PerformClick()
+        Assert.True(glavni.IsDisposed OrElse Not glavni.Visible)
     End Sub
 
     <Fact>

@@ -1,0 +1,95 @@
+Imports CrystalDecisions.CrystalReports.Engine
+
+Public Class BoravakTests
+    Inherits Pomoc
+
+    Private Function Boravak() As frmBoravak
+        Otvori()
+        Sql("INSERT INTO Deca VALUES (7, 'Petrović', 'Ana'); INSERT INTO Deca VALUES (8, 'Ilić', 'Bojan')")
+        Sql("INSERT INTO Vaspitac VALUES (12, 'Marija Kostić')")
+        Return Prikazi(Forms.frmBoravak)
+    End Function
+
+    ''' <summary>
+    ''' Answers a print form opened by a button: types the teacher's code, clicks cmdPrikazi, keeps the
+    ''' name shown (rez(0)) and the viewer's report (rez(1)), and closes the form.
+    ''' </summary>
+    Private Shared Function Pregled(ByVal sifra As String, ByVal rez As Object()) As Action(Of Form)
+        Return Sub(f)
+                   Unesi(DirectCast(f.Controls.Find("T1", True)(0), TextBox), sifra)
+                   rez(0) = f.Controls.Find("lbl2", True)(0).Text
+                   DirectCast(f.Controls.Find("cmdPrikazi", True)(0), Button).PerformClick()
+                   rez(1) = DirectCast(f.Controls.Find("CrystalReportViewer1", True)(0), CrystalDecisions.Windows.Forms.CrystalReportViewer).ReportSource
+                   f.Close()
+               End Sub
+    End Function
+
+    <Fact>
+    Public Sub Stays_are_added_changed_and_deleted_for_a_known_child()
+        Dim forma As frmBoravak = Boravak()
+        Odgovori(Izaberi(1), Sub() Taster(forma.T1, Keys.F2))
+        Assert.Equal("7", forma.T1.Text)
+        Unesi(forma.T1, forma.T1.Text)
+        Assert.Equal("Petrović Ana", forma.lblSifra.Text)
+        Unesi(forma.T2, "20") : Unesi(forma.T3, "5") : Unesi(forma.T4, "3") : Unesi(forma.T5, "jutro")
+        Assert.Equal("7|20.0|5.0|3.0|jutro", Citaj("SELECT Sifra || '|' || Boravak || '|' || Rezija || '|' || Skala || '|' || Napomena FROM Boravak"))
+        Assert.Equal("", forma.lblSifra.Text)
+        Unesi(forma.T1, "7")
+        Assert.Equal("20", forma.T2.Text)
+        Unesi(forma.T2, "22") : Unesi(forma.T3, "5") : Unesi(forma.T4, "3") : Unesi(forma.T5, "")
+        Assert.Equal("7|22.0|", Citaj("SELECT Sifra || '|' || Boravak || '|' || Napomena FROM Boravak"))
+        Unesi(forma.T1, "7")
+        Assert.Contains("Da li ste sigurni", Odgovori(Da, Sub() Taster(forma.T2, Keys.F11)))
+        Assert.Equal("0", Citaj("SELECT COUNT(*) FROM Boravak"))
+    End Sub
+
+    <Fact>
+    Public Sub Unknown_child_keeps_the_cursor_and_F11_deletes_only_a_shown_stay()
+        Dim forma As frmBoravak = Boravak()
+        Sql("INSERT INTO Boravak VALUES (7, 20, 5, 3, '')")
+        Unesi(forma.T1, "99")
+        Assert.Equal("NE POSTOJI", forma.lblSifra.Text)
+        Assert.True(forma.T1.Enabled)
+        Assert.False(forma.T2.Enabled)
+        Unesi(forma.T1, "8")
+        Assert.Contains("Boravak ne postoji", Odgovori(U_redu, Sub() Taster(forma.T2, Keys.F11)))
+        Assert.Equal("7", Citaj("SELECT Sifra FROM Boravak"))
+        Unesi(forma.T1, "7") : Unesi(forma.T2, "21") : Unesi(forma.T3, "5") : Unesi(forma.T4, "3") : Unesi(forma.T5, "")
+        Assert.Equal("", forma.T1.Text)
+        Odgovori(Da, Sub() Taster(forma.T1, Keys.F11))
+        Assert.Equal("7|21.0", Citaj("SELECT Sifra || '|' || Boravak FROM Boravak"))
+    End Sub
+
+    <Fact>
+    Public Sub Delete_all_removes_every_stay_only_after_yes()
+        Dim forma As frmBoravak = Boravak()
+        Sql("INSERT INTO Boravak VALUES (7, 20, 5, 3, ''); INSERT INTO Boravak VALUES (8, 18, 5, 3, '')")
+        Unesi(forma.T1, "8")
+        Assert.Contains("Da li ste sigurni", Odgovori(Ne, Sub() forma.cmdBrisi.PerformClick()))
+        Assert.Equal("2", Citaj("SELECT COUNT(*) FROM Boravak"))
+        Dim posleNe As Boolean = forma.T1.Enabled Or forma.T2.Enabled
+        Odgovori(Da, Sub() forma.cmdBrisi.PerformClick())
+        Assert.Equal("0", Citaj("SELECT COUNT(*) FROM Boravak"))
+        Assert.True(forma.T1.Enabled)
+        Assert.Equal("", forma.T2.Text)
+        Assert.True(posleNe, "After No the form is left with no field enabled to type in.")
+    End Sub
+
+    <Fact>
+    Public Sub Stay_reports_select_the_teacher_or_all()
+        Dim forma As frmBoravak = Boravak()
+        Dim rez(1) As Object
+        Odgovori(Pregled("12", rez), Sub() forma.cmdStampaj.PerformClick())
+        Assert.Equal("Marija Kostić", rez(0))
+        Dim izvestaj As ReportClass = rez(1)
+        Assert.Equal("rptBoravak.rpt", izvestaj.ResourceName)
+        Assert.Equal(putD, izvestaj.DataSourceConnections(0).ServerName)
+        Assert.Equal("{Vaspitac.Sifra}= 12", izvestaj.RecordSelectionFormula)
+        Odgovori(Pregled("", rez), Sub() forma.cmdPrazan.PerformClick())
+        izvestaj = rez(1)
+        Assert.Equal("rptBoravakPrazan.rpt", izvestaj.ResourceName)
+        Assert.Equal(putD, izvestaj.DataSourceConnections(0).ServerName)
+        Assert.Equal("{Vaspitac.Sifra}<> 0", izvestaj.RecordSelectionFormula)
+        Assert.True(forma.T1.Enabled)
+    End Sub
+End Class
