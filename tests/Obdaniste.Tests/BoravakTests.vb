@@ -92,4 +92,17 @@ Public Class BoravakTests
         Assert.Equal("{Vaspitac.Sifra}<> 0", izvestaj.RecordSelectionFormula)
         Assert.True(forma.T1.Enabled)
     End Sub
+
+    <Fact>
+    Public Sub Cancelled_teacher_lookup_leaves_the_code()
+        Otvori()
+        Sql("INSERT INTO Vaspitac VALUES (12, 'Marija Kostić')")
+        Dim prazan As frmPrazanBoravak = Prikazi(Forms.frmPrazanBoravak)
+        prazan.T1.Text = "5"
+        Odgovori(Izaberi(-1), Sub() Taster(prazan.T1, Keys.F2))
+        Assert.Equal("", IzabranaSifra)
+        Assert.Equal("5", prazan.T1.Text)
+        Odgovori(Izaberi(0), Sub() Taster(prazan.T1, Keys.F2))
+        Assert.Equal("12|Marija Kostić", prazan.T1.Text & "|" & prazan.lbl2.Text)
+    End Sub
 End Class

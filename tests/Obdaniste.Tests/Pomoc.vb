@@ -89,14 +89,15 @@ Public MustInherit Class Pomoc
     End Sub
 
     ''' <summary>
-    ''' Answers the lookup grid: picks row i and presses Enter on it (without DoEvents, which would
+    ''' Answers the lookup grid: picks row i and presses Enter on it, or Esc for i = -1 (without DoEvents, which would
     ''' leave Mono's modal loop waiting once the grid has closed).
     ''' </summary>
     Protected Shared Function Izaberi(ByVal i As Integer) As Action(Of Form)
         Return Sub(f)
                    Dim grid As DataGridView = DirectCast(f, frmGridF2).DataGridView1
-                   grid.CurrentCell = grid.Rows(i).Cells(0)
-                   GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, New Object() {New KeyEventArgs(Keys.Enter)})
+                   Dim kljuc As Keys = Keys.Escape
+                   If i >= 0 Then grid.CurrentCell = grid.Rows(i).Cells(0) : kljuc = Keys.Enter
+                   GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, New Object() {New KeyEventArgs(kljuc)})
                End Sub
     End Function
 
