@@ -36,7 +36,7 @@ Namespace CrystalDecisions.Windows.Forms
         End Property
 
         ''' <summary>The lines drawn for the current report (read at paint time, as the forms set the formula last).</summary>
-        Public ReadOnly Property Lines As String()
+        Private ReadOnly Property Lines As String()
             Get
                 Dim rpt As ReportClass = TryCast(objIzvor, ReportClass)
                 If rpt Is Nothing Then Return New String() {}
