@@ -1,5 +1,3 @@
-Imports CrystalDecisions.CrystalReports.Engine
-
 Public Class BoravakTests
     Inherits Pomoc
 
@@ -19,7 +17,7 @@ Public Class BoravakTests
                    Unesi(DirectCast(f.Controls.Find("T1", True)(0), TextBox), sifra)
                    rez(0) = f.Controls.Find("lbl2", True)(0).Text
                    DirectCast(f.Controls.Find("cmdPrikazi", True)(0), Button).PerformClick()
-                   rez(1) = DirectCast(f.Controls.Find("CrystalReportViewer1", True)(0), CrystalDecisions.Windows.Forms.CrystalReportViewer).ReportSource
+                   rez(1) = Izvestaj(f)
                    f.Close()
                End Sub
     End Function
@@ -81,15 +79,9 @@ Public Class BoravakTests
         Dim rez(1) As Object
         Odgovori(Pregled("12", rez), Sub() forma.cmdStampaj.PerformClick())
         Assert.Equal("Marija Kostić", rez(0))
-        Dim izvestaj As ReportClass = rez(1)
-        Assert.Equal("rptBoravak.rpt", izvestaj.ResourceName)
-        Assert.Equal(putD, izvestaj.DataSourceConnections(0).ServerName)
-        Assert.Equal("{Vaspitac.Sifra}= 12", izvestaj.RecordSelectionFormula)
+        Proveri(rez(1), "rptBoravak.rpt", "{Vaspitac.Sifra}= 12")
         Odgovori(Pregled("", rez), Sub() forma.cmdPrazan.PerformClick())
-        izvestaj = rez(1)
-        Assert.Equal("rptBoravakPrazan.rpt", izvestaj.ResourceName)
-        Assert.Equal(putD, izvestaj.DataSourceConnections(0).ServerName)
-        Assert.Equal("{Vaspitac.Sifra}<> 0", izvestaj.RecordSelectionFormula)
+        Proveri(rez(1), "rptBoravakPrazan.rpt", "{Vaspitac.Sifra}<> 0")
         Assert.True(forma.T1.Enabled)
     End Sub
 

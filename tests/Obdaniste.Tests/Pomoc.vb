@@ -1,5 +1,6 @@
 Imports System.Reflection
 Imports Mono.Data.Sqlite
+Imports CrystalDecisions.CrystalReports.Engine
 
 ''' <summary>
 ''' Base of the tests: a data folder of its own with this year's database made from
@@ -150,6 +151,18 @@ Public MustInherit Class Pomoc
     Protected Shared ReadOnly Da As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.Yes
     Protected Shared ReadOnly Ne As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.No
     Protected Shared ReadOnly U_redu As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.OK
+
+    ''' <summary>The report shown by the viewer of a print form.</summary>
+    Protected Shared Function Izvestaj(ByVal forma As Form) As ReportClass
+        Return DirectCast(forma.Controls.Find("CrystalReportViewer1", True)(0), CrystalDecisions.Windows.Forms.CrystalReportViewer).ReportSource
+    End Function
+
+    ''' <summary>The report is naziv, connected to the year's database, selected by formula.</summary>
+    Protected Shared Sub Proveri(ByVal rpt As ReportClass, ByVal naziv As String, ByVal formula As String)
+        Assert.Equal(naziv, rpt.ResourceName)
+        Assert.Equal(putD, rpt.DataSourceConnections(0).ServerName)
+        Assert.Equal(formula, rpt.RecordSelectionFormula)
+    End Sub
 
     Public Overridable Sub Dispose() Implements IDisposable.Dispose
         For i As Integer = Application.OpenForms.Count - 1 To 0 Step -1

@@ -1,13 +1,7 @@
 Imports CrystalDecisions.CrystalReports.Engine
-Imports CrystalDecisions.Windows.Forms
 
 Public Class StampaTests
     Inherits Pomoc
-
-    ''' <summary>The report shown by the viewer of a print form.</summary>
-    Private Shared Function Izvestaj(ByVal forma As Form) As ReportClass
-        Return DirectCast(forma.Controls.Find("CrystalReportViewer1", True)(0), CrystalReportViewer).ReportSource
-    End Function
 
     ''' <summary>Clicks a form's print button and, in the print form it opens, cmdPrikazi; closes it.</summary>
     Private Shared Function Stampaj(ByVal dugme As Button) As ReportClass
@@ -19,12 +13,6 @@ Public Class StampaTests
                  End Sub, Sub() dugme.PerformClick())
         Return rpt
     End Function
-
-    Private Shared Sub Proveri(ByVal rpt As ReportClass, ByVal naziv As String, ByVal formula As String)
-        Assert.Equal(naziv, rpt.ResourceName)
-        Assert.Equal(putD, rpt.DataSourceConnections(0).ServerName)
-        Assert.Equal(formula, rpt.RecordSelectionFormula)
-    End Sub
 
     <Fact>
     Public Sub Print_buttons_of_prices_groups_parents_and_entries_show_their_lists()
