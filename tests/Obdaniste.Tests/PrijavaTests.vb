@@ -63,10 +63,15 @@ Public Class PrijavaTests
     Public Sub New_year_copies_the_database_without_entries()
         Sql("INSERT INTO Cena VALUES (1, 'Mesecna', 100); INSERT INTO Obracun VALUES (26, 3); " &
             "INSERT INTO Promene VALUES (1, 7, '2026-03-15 00:00:00', 10, 0, 'x')")
-        Dim prijava As frmEVRILIXPrijava = Prikazi(Forms.frmEVRILIXPrijava)
-        Prijavi(prijava, "admin", "admin")
-        Dim poruka As String = Odgovori(U_redu, Sub() prijava.NovGodina.PerformClick())
+        Dim glavni As frmGlavni = Forms.frmGlavni
+        Dim poruka As String = Nothing
+        Odgovori(Sub(f)
+                     Dim prijava As frmEVRILIXPrijava = f
+                     Prijavi(prijava, "admin", "admin")
+                     poruka = Odgovori(U_redu, Sub() prijava.NovGodina.PerformClick(), False)
+                 End Sub, Sub() glavni.Show())
         Assert.Contains("PONOVO SE PRIJAVI", poruka)
+        Assert.True(glavni.IsDisposed OrElse Not glavni.Visible, "The main window stays after the new year.")
         Dim nova As String = IO.Path.Combine(Folder, "data", "OBD" & (Today.Year + 1) & ".mdb")
         Assert.Equal("0|0", Citaj("SELECT COUNT(*) FROM Obracun UNION ALL SELECT COUNT(*) FROM Promene", nova))
         Assert.Equal("Mesecna", Citaj("SELECT Naziv FROM Cena", nova))
