@@ -80,6 +80,7 @@ Public Class frmBoravak
                         If vbooZapisPostoji = True Then
                             BrisiZapis()
                             BrisiFormu(0)
+                            vbooZapisPostoji = False
                             StojiNaTB.Enabled = False
                             T1.Enabled = True
                             T1.Focus()

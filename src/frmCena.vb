@@ -85,11 +85,12 @@ Public Class frmCena
                 End Select
 
                 If vProvera = True Then
-                    ' vbooZapisPostoji is set only by PrikaziZapis and cleared after a save or a
-                    ' delete, so F11 acts only on the entry the last lookup shows.
+                    ' vbooZapisPostoji is set only by PrikaziZapis and cleared after a save and
+                    ' whenever F11 empties the form, so F11 acts only on the entry shown.
                     If vbooZapisPostoji = True Then
                         BrisiZapis()
                         BrisiFormu(0)
+                        vbooZapisPostoji = False
                         StojiNaTB.Enabled = False
                         T1.Enabled = True
                         T1.Focus()

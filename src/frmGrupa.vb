@@ -87,6 +87,7 @@ Public Class frmGrupa
                         If vbooZapisPostoji = True Then
                             BrisiZapis()
                             BrisiFormu(0)
+                            vbooZapisPostoji = False
                             StojiNaTB.Enabled = False
                             T1.Enabled = True
                             T1.Focus()

@@ -106,6 +106,7 @@ Public Class frmRoditelj
                         If vbooZapisPostoji = True Then 'ukoliko se prikazao zapis sa F2 brise se
                             BrisiZapis()
                             BrisiFormu(0)
+                            vbooZapisPostoji = False
                             StojiNaTB.Enabled = False
                             T1.Enabled = True
                             T1.Focus()

@@ -77,4 +77,23 @@ Public Class SifrarniciTests
         Assert.Equal("", cena.T2.Text)
         Assert.Contains("Cena ne postoji", Odgovori(Ne, Sub() Taster(cena.T1, Keys.F11)))
     End Sub
+
+    <Fact>
+    Public Sub F11_answered_No_leaves_nothing_shown_to_delete()
+        Otvori()
+        Sql("INSERT INTO Cena VALUES (4, 'Dnevni', 10); INSERT INTO Grupa VALUES (3, 'Leptirići'); " &
+            "INSERT INTO Roditelj VALUES (12, 'Jovanović', 'Milan', '', ''); INSERT INTO Deca VALUES (7, 'Petrović', 'Ana'); " &
+            "INSERT INTO Boravak VALUES (7, 20, 5, 3, '')")
+        Dim sifre As New Dictionary(Of Form, String) From {{Forms.frmCena, "4"}, {Forms.frmGrupa, "3"}, {Forms.frmRoditelj, "12"}, {Forms.frmBoravak, "7"}}
+        For Each forma As Form In sifre.Keys
+            Prikazi(forma)
+            Dim T1 As TextBox = forma.Controls.Find("T1", True)(0)
+            Unesi(T1, sifre(forma))
+            Odgovori(Ne, Sub() Taster(forma.Controls.Find("T2", True)(0), Keys.F11))
+            Assert.Contains("ne postoji", Odgovori(Da, Sub() Taster(T1, Keys.F11)))
+            forma.Close()
+        Next
+        Assert.Equal("1|1|1|1", Citaj("SELECT COUNT(*) FROM Cena UNION ALL SELECT COUNT(*) FROM Grupa UNION ALL " &
+                                      "SELECT COUNT(*) FROM Roditelj UNION ALL SELECT COUNT(*) FROM Boravak"))
+    End Sub
 End Class
