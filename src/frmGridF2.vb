@@ -3,7 +3,10 @@ Public Class frmGridF2
 
     Private Sub frmGridF2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' strSQL, strRedosled and FirmaDod come from the TRAZI of the form that opened the grid.
-        CitajTabelu(myTable1, strSQL & " ORDER BY " & strRedosled, " ")
+        ' The rows are read with an adapter of the grid's own, so the calling form's myAdapter,
+        ' RedW and BrojRedovaW stay as it left them.
+        Dim Adapter As New OleDbDataAdapter(New OleDbCommand(strSQL & " ORDER BY " & strRedosled, cnADONet1))
+        Adapter.Fill(myTable1)
         DataGridView1.DataSource = myTable1
         ' FirmaDod is set only for queries with a third column (Ime).
         If FirmaDod <> "" Then DataGridView1.Columns(2).Width = Val(FirmaDod)

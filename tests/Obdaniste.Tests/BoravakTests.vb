@@ -9,12 +9,14 @@ Public Class BoravakTests
     End Function
 
     ''' <summary>
-    ''' Answers a print form opened by a button: types the teacher's code, clicks cmdPrikazi, keeps the
-    ''' name shown (rez(0)) and the viewer's report (rez(1)), and closes the form.
+    ''' Answers a print form opened by a button: types the teacher's code (or, for Nothing, picks the
+    ''' first teacher in the F2 grid), clicks cmdPrikazi, keeps the name shown (rez(0)) and the
+    ''' viewer's report (rez(1)), and closes the form.
     ''' </summary>
     Private Shared Function Pregled(ByVal sifra As String, ByVal rez As Object()) As Action(Of Form)
         Return Sub(f)
-                   Unesi(DirectCast(f.Controls.Find("T1", True)(0), TextBox), sifra)
+                   Dim T1 As TextBox = f.Controls.Find("T1", True)(0)
+                   If sifra Is Nothing Then Odgovori(Izaberi(0), Sub() Taster(T1, Keys.F2)) Else Unesi(T1, sifra)
                    rez(0) = f.Controls.Find("lbl2", True)(0).Text
                    DirectCast(f.Controls.Find("cmdPrikazi", True)(0), Button).PerformClick()
                    rez(1) = Izvestaj(f)
@@ -74,15 +76,19 @@ Public Class BoravakTests
     End Sub
 
     <Fact>
-    Public Sub Stay_reports_select_the_teacher_or_all()
+    Public Sub Stay_reports_select_the_teacher_or_all_and_leave_the_shown_stay_to_save()
         Dim forma As frmBoravak = Boravak()
+        Sql("INSERT INTO Boravak VALUES (7, 20, 5, 3, '')")
+        Unesi(forma.T1, "7")
         Dim rez(1) As Object
-        Odgovori(Pregled("12", rez), Sub() forma.cmdStampaj.PerformClick())
+        Odgovori(Pregled(Nothing, rez), Sub() forma.cmdStampaj.PerformClick())
         Assert.Equal("Marija Kostić", rez(0))
         Proveri(rez(1), "rptBoravak.rpt", "{Vaspitac.Sifra}= 12")
         Odgovori(Pregled("", rez), Sub() forma.cmdPrazan.PerformClick())
         Proveri(rez(1), "rptBoravakPrazan.rpt", "{Vaspitac.Sifra}<> 0")
         Assert.True(forma.T1.Enabled)
+        Unesi(forma.T2, "25") : Unesi(forma.T3, "5") : Unesi(forma.T4, "3") : Unesi(forma.T5, "")
+        Assert.Equal("7|25.0", Citaj("SELECT Sifra || '|' || Boravak FROM Boravak"))
     End Sub
 
     <Fact>
