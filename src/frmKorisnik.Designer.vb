@@ -22,69 +22,107 @@ Partial Class frmKorisnik
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.DataGridView1 = New System.Windows.Forms.DataGridView
-        Me.cmdSnimi = New System.Windows.Forms.Button
+        Me.T1 = New System.Windows.Forms.TextBox
+        Me.T2 = New System.Windows.Forms.TextBox
+        Me.T3 = New System.Windows.Forms.TextBox
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.Label3 = New System.Windows.Forms.Label
         Me.cmdKraj = New System.Windows.Forms.Button
-        CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
-        'DataGridView1
+        'T1
         '
-        Me.DataGridView1.BackgroundColor = System.Drawing.Color.Lavender
-        Me.DataGridView1.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.DataGridView1.Location = New System.Drawing.Point(12, 61)
-        Me.DataGridView1.Name = "DataGridView1"
-        Me.DataGridView1.Size = New System.Drawing.Size(396, 260)
-        Me.DataGridView1.TabIndex = 0
+        Me.T1.CharacterCasing = System.Windows.Forms.CharacterCasing.Lower
+        Me.T1.Location = New System.Drawing.Point(68, 11)
+        Me.T1.MaxLength = 8
+        Me.T1.Name = "T1"
+        Me.T1.Size = New System.Drawing.Size(100, 20)
+        Me.T1.TabIndex = 0
         '
-        'cmdSnimi
+        'T2
         '
-        Me.cmdSnimi.BackColor = System.Drawing.Color.White
-        Me.cmdSnimi.Cursor = System.Windows.Forms.Cursors.Default
-        Me.cmdSnimi.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.cmdSnimi.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.cmdSnimi.Location = New System.Drawing.Point(12, 12)
-        Me.cmdSnimi.Name = "cmdSnimi"
-        Me.cmdSnimi.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.cmdSnimi.Size = New System.Drawing.Size(73, 32)
-        Me.cmdSnimi.TabIndex = 1
-        Me.cmdSnimi.Text = "&Snimi"
-        Me.cmdSnimi.UseVisualStyleBackColor = False
+        Me.T2.CharacterCasing = System.Windows.Forms.CharacterCasing.Lower
+        Me.T2.Enabled = False
+        Me.T2.Location = New System.Drawing.Point(68, 37)
+        Me.T2.MaxLength = 14
+        Me.T2.Name = "T2"
+        Me.T2.Size = New System.Drawing.Size(100, 20)
+        Me.T2.TabIndex = 1
+        '
+        'T3
+        '
+        Me.T3.Enabled = False
+        Me.T3.Location = New System.Drawing.Point(68, 63)
+        Me.T3.MaxLength = 3
+        Me.T3.Name = "T3"
+        Me.T3.Size = New System.Drawing.Size(40, 20)
+        Me.T3.TabIndex = 2
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(12, 14)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(47, 13)
+        Me.Label1.TabIndex = 4
+        Me.Label1.Text = "Korisnik"
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(12, 40)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(44, 13)
+        Me.Label2.TabIndex = 5
+        Me.Label2.Text = "Lozinka"
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Location = New System.Drawing.Point(12, 66)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(28, 13)
+        Me.Label3.TabIndex = 6
+        Me.Label3.Text = "Nivo"
         '
         'cmdKraj
         '
-        Me.cmdKraj.BackColor = System.Drawing.SystemColors.Control
         Me.cmdKraj.BackgroundImage = My.Resources.Resources.Bitmap5
         Me.cmdKraj.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
-        Me.cmdKraj.Cursor = System.Windows.Forms.Cursors.Default
-        Me.cmdKraj.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.cmdKraj.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.cmdKraj.Location = New System.Drawing.Point(91, 12)
+        Me.cmdKraj.Location = New System.Drawing.Point(95, 95)
         Me.cmdKraj.Name = "cmdKraj"
-        Me.cmdKraj.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.cmdKraj.Size = New System.Drawing.Size(73, 32)
-        Me.cmdKraj.TabIndex = 2
-        Me.cmdKraj.UseVisualStyleBackColor = False
+        Me.cmdKraj.Size = New System.Drawing.Size(73, 36)
+        Me.cmdKraj.TabIndex = 3
+        Me.cmdKraj.UseVisualStyleBackColor = True
         '
         'frmKorisnik
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.Lavender
-        Me.ClientSize = New System.Drawing.Size(420, 333)
-        Me.Controls.Add(Me.DataGridView1)
-        Me.Controls.Add(Me.cmdSnimi)
+        Me.ClientSize = New System.Drawing.Size(184, 145)
         Me.Controls.Add(Me.cmdKraj)
+        Me.Controls.Add(Me.T3)
+        Me.Controls.Add(Me.T2)
+        Me.Controls.Add(Me.T1)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.Label1)
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "frmKorisnik"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Korisnici"
-        CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
+        Me.PerformLayout()
 
     End Sub
-    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
-    Public WithEvents cmdSnimi As System.Windows.Forms.Button
+    Friend WithEvents T1 As System.Windows.Forms.TextBox
+    Friend WithEvents T2 As System.Windows.Forms.TextBox
+    Friend WithEvents T3 As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
     Public WithEvents cmdKraj As System.Windows.Forms.Button
 End Class

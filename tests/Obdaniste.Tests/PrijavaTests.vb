@@ -83,19 +83,24 @@ Public Class PrijavaTests
     Public Sub Users_are_added_changed_and_deleted()
         Dim prijava As frmEVRILIXPrijava = Prikazi(Forms.frmEVRILIXPrijava)
         Prijavi(prijava, "admin", "admin")
-        Dim posleUpisa As String = Nothing
+        Dim prazno As String = Nothing, prikazan As String = Nothing, posleUpisa As String = Nothing
         Odgovori(Sub(f)
                      Dim korisnici As frmKorisnik = f
-                     Dim tabela As DataTable = korisnici.DataGridView1.DataSource
-                     tabela.Rows.Add("ana", "tajna", 2)
-                     tabela.Rows(0)("Nivo") = 3
-                     korisnici.cmdSnimi.PerformClick()
-                     posleUpisa = Citaj("SELECT Korisnik || ':' || Nivo FROM EVRILIXUser ORDER BY Korisnik")
-                     tabela.Rows(1).Delete()
-                     korisnici.cmdSnimi.PerformClick()
+                     Unesi(korisnici.T1, "ana") : Unesi(korisnici.T2, "")
+                     prazno = korisnici.T2.Enabled & "|" & korisnici.T3.Enabled
+                     Unesi(korisnici.T2, "tajna") : Unesi(korisnici.T3, "2")
+                     Unesi(korisnici.T1, "marko") : Unesi(korisnici.T2, "m1") : Unesi(korisnici.T3, "1")
+                     Unesi(korisnici.T1, "admin")
+                     prikazan = korisnici.T2.Text & "|" & korisnici.T3.Text
+                     Unesi(korisnici.T2, "nova") : Unesi(korisnici.T3, "3")
+                     posleUpisa = Citaj("SELECT Korisnik || ':' || Lozinka || ':' || Nivo FROM EVRILIXUser ORDER BY Korisnik")
+                     Unesi(korisnici.T1, "ana")
+                     Odgovori(Da, Sub() Taster(korisnici.T2, Keys.F11))
                      korisnici.cmdKraj.PerformClick()
                  End Sub, Sub() prijava.cmdKorisnik.PerformClick())
-        Assert.Equal("admin:3|ana:2", posleUpisa)
-        Assert.Equal("admin:3", Citaj("SELECT Korisnik || ':' || Nivo FROM EVRILIXUser"))
+        Assert.Equal("True|False", prazno)
+        Assert.Equal("admin|1", prikazan)
+        Assert.Equal("admin:nova:3|ana:tajna:2|marko:m1:1", posleUpisa)
+        Assert.Equal("admin:3|marko:1", Citaj("SELECT Korisnik || ':' || Nivo FROM EVRILIXUser ORDER BY Korisnik"))
     End Sub
 End Class
