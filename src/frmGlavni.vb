@@ -1,7 +1,8 @@
 Public Class frmGlavni
     Private Sub frmGlavni_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         frmEVRILIXPrijava.ShowDialog()
-        ' Mono enables this form again only when the login closes, not when NovGodina disposes it.
+        ' Under Mono the login enables this form again only when it closes; NovGodina disposes it,
+        ' and a disabled form ignores Close.
         Me.Enabled = True
         If Not Prijavljen Then Me.Close()
     End Sub

@@ -110,8 +110,8 @@ Public MustInherit Class Pomoc
 
     ''' <summary>
     ''' Starts a timer that answers the next modal form (a message box or the lookup grid) with
-    ''' odgovor, then runs radnja, which opens it. Without saCekanjem no DoEvents follows, which would take
-    ''' the quit that a modal form disposed by radnja leaves for its ShowDialog.
+    ''' odgovor, then runs radnja, which opens it. Without saCekanjem no DoEvents follows, which
+    ''' would take the quit that a modal form disposed by radnja leaves for its ShowDialog.
     ''' </summary>
     Protected Shared Function Odgovori(ByVal odgovor As Action(Of Form), ByVal radnja As Action, Optional ByVal saCekanjem As Boolean = True) As String
         Dim pre As New List(Of Form)
