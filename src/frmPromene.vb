@@ -90,8 +90,10 @@ Public Class frmPromene
                         End If
 
                         ' For consecutive new entries the last accepted day, month and year are
-                        ' kept. PredlozenBroj was just refreshed by Najveca inside UpisiZapis.
+                        ' kept. PredlozenBroj was just refreshed by Najveca inside UpisiZapis, and
+                        ' the next entry is new even when the one just saved was shown by number.
                         txtRB.Text = PredlozenBroj
+                        vbooZapisPostoji = False
                         T2.Text = Dan
                         T3.Text = Mesec
                         T4.Text = Godina

@@ -96,6 +96,11 @@ Public Class PromeneTests
         Assert.Equal("4|", forma.txtRB.Text & "|" & forma.T7.Text)
         Assert.True(forma.cmdIspravka.Enabled)
         Assert.True(forma.T1.Enabled)
+        Unesi(forma.txtRB, "2")
+        Unesi(forma.T1, "3") : Datum(forma, "2", "3", Gg) : Unesi(forma.T5, "200") : Unesi(forma.T6, "0") : Unesi(forma.T7, "Stavka 2")
+        Assert.Equal("4", forma.txtRB.Text)
+        Unesi(forma.T1, "3") : Datum(forma, "5", "3", Gg) : Unesi(forma.T5, "50") : Unesi(forma.T6, "0") : Unesi(forma.T7, "Nova")
+        Assert.Equal("1|2|3|4|Nova", Citaj("SELECT RB FROM Promene ORDER BY RB") & "|" & Citaj("SELECT Opis FROM Promene WHERE RB = 4"))
     End Sub
 
     <Fact>
