@@ -256,7 +256,7 @@ Public Class frmEVRILIXPrijava
             End If
 
         Next
-        T0.Text = ListBox1.Items(0)
+        If ListBox1.Items.Count > 0 Then T0.Text = ListBox1.Items(0)
     End Sub
 
     Private Sub cmdKorisnik_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdKorisnik.Click

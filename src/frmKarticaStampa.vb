@@ -59,6 +59,7 @@ Public Class frmKarticaStampa
     End Sub
 
     Private Sub cmdPrikazi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrikazi.Click
+        If CrystalReportViewer1.ReportSource IsNot Nothing Then CrystalReportViewer1.ReportSource.Dispose()
         Dim rptIzvestaj As New rptKartica1
         rptIzvestaj.DataSourceConnections.Item(0).SetConnection(putD, putD, False)
         ' Val keeps only the leading number, so "12a" selects parent 12.
@@ -76,6 +77,7 @@ Public Class frmKarticaStampa
     End Sub
 
     Private Sub frmKarticaStampa_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        If CrystalReportViewer1.ReportSource IsNot Nothing Then CrystalReportViewer1.ReportSource.Dispose()
         Me.Close()
         Me.Dispose()
     End Sub

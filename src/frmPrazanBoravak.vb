@@ -52,6 +52,7 @@ Public Class frmPrazanBoravak
     End Sub
 
     Private Sub cmdPrikazi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrikazi.Click
+        If CrystalReportViewer1.ReportSource IsNot Nothing Then CrystalReportViewer1.ReportSource.Dispose()
         Dim objRptPrazanBoravak As New rptBoravakPrazan()
         objRptPrazanBoravak.DataSourceConnections(0).SetConnection(putD, putD, False)
         ' For "12" this gives {Vaspitac.Sifra}= 12.
@@ -70,6 +71,7 @@ Public Class frmPrazanBoravak
 
 
     Private Sub frmPrazanBoravak_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        If CrystalReportViewer1.ReportSource IsNot Nothing Then CrystalReportViewer1.ReportSource.Dispose()
         Me.Close()
         Me.Dispose()
     End Sub

@@ -4,6 +4,7 @@ Public Class frmSpisakZ
     Dim mytable1 As DataTable = New DataTable
     Dim strSQL1 As String 'stringovi za rad sa tabelama
     Private Sub cmdPrikazi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrikazi.Click
+        If CrystalReportViewer1.ReportSource IsNot Nothing Then CrystalReportViewer1.ReportSource.Dispose()
         Dim myReport As rptSpisakZ = New rptSpisakZ()
         myReport.DataSourceConnections.Item(0).SetConnection(putD, putD, False)
         ' Val gives 0 for empty or non-numeric text, so blank boxes select month 0 and year 0 and
@@ -23,6 +24,7 @@ Public Class frmSpisakZ
 
     End Sub
     Private Sub frmSpisakZ_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        If CrystalReportViewer1.ReportSource IsNot Nothing Then CrystalReportViewer1.ReportSource.Dispose()
         Me.Close() 'zatvara formu 
         Me.Dispose()
     End Sub

@@ -3,6 +3,7 @@ Public Class frmStamaFaktura
     Dim strSQL1 As String
 
     Private Sub cmdObradi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdObradi.Click
+        If CrystalReportViewer1.ReportSource IsNot Nothing Then CrystalReportViewer1.ReportSource.Dispose()
 
         Dim mu As New rptRobFak1
 
@@ -110,6 +111,7 @@ Public Class frmStamaFaktura
 
     Private Sub frmStamaFaktura_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
+        If CrystalReportViewer1.ReportSource IsNot Nothing Then CrystalReportViewer1.ReportSource.Dispose()
         Me.Dispose()
 
     End Sub

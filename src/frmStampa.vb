@@ -1,6 +1,7 @@
 Public Class frmStampa
 
     Private Sub cmdPrikazi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrikazi.Click
+        If CrystalReportViewer1.ReportSource IsNot Nothing Then CrystalReportViewer1.ReportSource.Dispose()
 
         ' vTabelaP picks the report; a value matching none of these leaves the viewer's previous
         ' report in place.
@@ -62,6 +63,7 @@ Public Class frmStampa
     End Sub
 
     Private Sub frmStampa_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        If CrystalReportViewer1.ReportSource IsNot Nothing Then CrystalReportViewer1.ReportSource.Dispose()
         Me.Close()
         Me.Dispose()
     End Sub

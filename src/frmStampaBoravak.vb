@@ -69,6 +69,7 @@ Public Class frmStampaBoravak
     End Sub
 
     Private Sub cmdPrikazi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrikazi.Click
+        If CrystalReportViewer1.ReportSource IsNot Nothing Then CrystalReportViewer1.ReportSource.Dispose()
 
         Dim rptBoravak As New rptBoravak
 
@@ -91,6 +92,7 @@ Public Class frmStampaBoravak
     End Sub
 
     Private Sub frmStampaBoravak_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        If CrystalReportViewer1.ReportSource IsNot Nothing Then CrystalReportViewer1.ReportSource.Dispose()
         Me.Close()
         Me.Dispose()
     End Sub
