@@ -3,8 +3,8 @@ Public Class frmStampa
     Private Sub cmdPrikazi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrikazi.Click
         If CrystalReportViewer1.ReportSource IsNot Nothing Then CrystalReportViewer1.ReportSource.Dispose()
 
-        ' vTabelaP picks the report; a value matching none of these leaves the viewer's previous
-        ' report in place.
+        ' vTabelaP picks the report. The calling form set it and it stays while this form is open,
+        ' so a value matching none of these leaves the viewer empty.
         If vTabelaP = "Cena" Then
             Dim rptCena As New rptCena
 
