@@ -9,7 +9,7 @@ Public Class frmBoravak
         NazivForme = Me
     End Sub
 
-    Private Sub frmCena_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmBoravak_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         NazivForme = Me
         vTabelaP = "Boravak"
     End Sub
@@ -195,7 +195,7 @@ T1.Leave, T2.Leave, T3.Leave, T4.Leave, T5.Leave
         StojiNaTB.BackColor = Color.White
     End Sub
     '------------------------------------------------------------------------------------------------
-    Private Sub T7_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T1.MouseDoubleClick
+    Private Sub T1_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T1.MouseDoubleClick
         ' The previous field is recorded before StojiNaTB moves to the clicked box.
         vintIndexTB = StojiNaTB
         StojiNaTB = sender

@@ -228,7 +228,7 @@ Public Class frmCena
         End If
     End Sub
 
-    Private Sub T7_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T1.MouseDoubleClick
+    Private Sub T1_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T1.MouseDoubleClick
         ' Keeps the previous box before StojiNaTB is reassigned, so this order matters.
         vintIndexTB = StojiNaTB
         StojiNaTB = sender

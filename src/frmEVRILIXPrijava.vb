@@ -195,7 +195,7 @@ Public Class frmEVRILIXPrijava
         End If
     End Sub
 
-    Private Sub Form1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown, T0.KeyDown, T1.KeyDown, T2.KeyDown, cmdOK.KeyDown
+    Private Sub frmEVRILIXPrijava_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown, T0.KeyDown, T1.KeyDown, T2.KeyDown, cmdOK.KeyDown
         If e.KeyCode = Keys.CapsLock Or e.KeyCode = Keys.NumLock Then
             ProveriLockKeys()
         End If

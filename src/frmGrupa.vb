@@ -19,7 +19,7 @@ Public Class frmGrupa
         NazivForme = Me
     End Sub
 
-    Private Sub frmCena_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmGrupa_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         NazivForme = Me
         vTabelaP = "Grupa"
         NajvecaSifra()
@@ -223,7 +223,7 @@ Public Class frmGrupa
 
     End Sub
 
-    Private Sub T7_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T1.MouseDoubleClick
+    Private Sub T1_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T1.MouseDoubleClick
         ' Stores the previously focused box before switching to the clicked one.
         vintIndexTB = StojiNaTB
         StojiNaTB = sender

@@ -426,7 +426,7 @@ Public Class frmPromene
 
     End Sub
 
-    Private Sub T7_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T1.MouseDoubleClick
+    Private Sub T1_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T1.MouseDoubleClick
         vintIndexTB = StojiNaTB
 
         StojiNaTB = sender

@@ -20,7 +20,7 @@ Public Class frmRoditelj
         NazivForme = Me
     End Sub
 
-    Private Sub frmCena_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmRoditelj_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         NazivForme = Me
         vTabelaP = "Roditelj"
         NajvecaSifra()
@@ -240,7 +240,7 @@ Public Class frmRoditelj
 
     End Sub
 
-    Private Sub T7_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T1.MouseDoubleClick
+    Private Sub T1_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T1.MouseDoubleClick
         '''Otvara se forma za izbor podatka
         vintIndexTB = StojiNaTB
         StojiNaTB = CType(sender, TextBox)
