@@ -155,8 +155,8 @@ Public Class frmBoravak
         Dim vvarConf As Short
         If vbooZapisPostoji = True Then
             vvarConf = MsgBox("Da li ste sigurni ?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question + vbDefaultButton2, "Brisanje boravka")
-            ' 7 is the No answer, which is also the default button.
-            If vvarConf = 7 Then Exit Sub
+            ' No is also the default button.
+            If vvarConf = vbNo Then Exit Sub
             ' The table holds only the rows read for this Sifra, and row 0 is the one shown.
             myTable1.Rows(0).Delete()
             myAdapter.Update(myTable1)
@@ -237,7 +237,7 @@ T1.Leave, T2.Leave, T3.Leave, T4.Leave, T5.Leave
     Private Sub cmdBrisi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBrisi.Click
         Dim vvarConf As Short
         vvarConf = MsgBox("Da li ste sigurni ?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question + vbDefaultButton2, "Brisanje boravka KOMPLETNOG")
-        If vvarConf = 7 Then Exit Sub
+        If vvarConf = vbNo Then Exit Sub
         StojiNaTB.Enabled = False
 
         ' With no WHERE clause, every Boravak row is removed.

@@ -179,7 +179,7 @@ Public Class frmPromene
                             txtRB.Enabled = True
                             txtRB.Focus()
                         Else
-                            MsgBox("Promena ne postoji!", 64, "Brisanje promene")
+                            MsgBox("Promena ne postoji!", MsgBoxStyle.Information, "Brisanje promene")
                         End If
 
                 End Select
@@ -288,10 +288,8 @@ Public Class frmPromene
 
         If Not vbooZapisPostoji Then Exit Sub
 
-        ' 308 is Yes/No buttons with an exclamation icon and No as the default button; 7 is the No
-        ' answer.
-        kom = MsgBox("Da li ste sigurni ?", 308, "Brisanje promene")
-        If kom = 7 Then Exit Sub
+        kom = MsgBox("Da li ste sigurni ?", MsgBoxStyle.YesNo + MsgBoxStyle.Exclamation + MsgBoxStyle.DefaultButton2, "Brisanje promene")
+        If kom = vbNo Then Exit Sub
 
         ' Row 0 is the record PrikaziZapis loaded.
         myTable1.Rows(0).Delete()
@@ -325,7 +323,7 @@ Public Class frmPromene
     Private Sub T1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles T3.KeyPress, T1.KeyPress, T4.KeyPress, T6.KeyPress, T5.KeyPress
 
         ' Backspace must pass unchanged or digits could not be erased.
-        If e.KeyChar = Chr(8) Then Exit Sub
+        If e.KeyChar = vbBack Then Exit Sub
 
         If e.KeyChar = "[" Then e.KeyChar = Chr(0)
         strCeliBrojevi = ".-0123456789"

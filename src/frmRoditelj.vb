@@ -186,8 +186,7 @@ Public Class frmRoditelj
     Private Sub BrisiZapis()
         Dim Pitanje As Int16
         If vbooZapisPostoji = True Then
-            ' 256 + 48 + 4 = No as default button + exclamation icon + Yes/No buttons.
-            Pitanje = MsgBox("Da li ste sigurni ?", 256 + 48 + 4 + 0, "Brisanje roditelja")
+            Pitanje = MsgBox("Da li ste sigurni ?", MsgBoxStyle.YesNo + MsgBoxStyle.Exclamation + MsgBoxStyle.DefaultButton2, "Brisanje roditelja")
             If Pitanje = vbNo Then Exit Sub
             ' The table holds the single row that PrikaziZapis loaded by code.
             myTable1.Rows(0).Delete()
@@ -201,7 +200,7 @@ Public Class frmRoditelj
 
     Private Sub T1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles T2.KeyPress, T1.KeyPress, T4.KeyPress, T5.KeyPress, T3.KeyPress
         ' Backspace always passes, even in the digits-only code field.
-        If e.KeyChar = Chr(8) Then Exit Sub
+        If e.KeyChar = vbBack Then Exit Sub
         If e.KeyChar = "[" Then e.KeyChar = ""
 
 
