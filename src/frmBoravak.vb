@@ -167,8 +167,8 @@ Public Class frmBoravak
     Private Sub T1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles _
  T1.KeyPress, T2.KeyPress, T3.KeyPress, T4.KeyPress, T5.KeyPress
         ' Backspace always passes, and "[" is blocked in every field.
-        If CStr(e.KeyChar) = vbBack Then Exit Sub
-        If CStr(e.KeyChar) = "[" Then e.KeyChar = ChrW(0)
+        If e.KeyChar = vbBack Then Exit Sub
+        If e.KeyChar = "[" Then e.KeyChar = ChrW(0)
 
         '---Provera dozvoljenih karaktera !------------------------------------------------
         Select Case ImePolja

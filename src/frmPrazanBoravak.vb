@@ -56,10 +56,10 @@ Public Class frmPrazanBoravak
         Dim objRptPrazanBoravak As New rptBoravakPrazan()
         objRptPrazanBoravak.DataSourceConnections(0).SetConnection(putD, putD, False)
         ' For "12" this gives {Vaspitac.Sifra}= 12.
-        strUslov = "{" + "Vaspitac" + "." + "Sifra" + "}" & "= " & Val(T1.Text)
+        strUslov = "{Vaspitac.Sifra}= " & Val(T1.Text)
         ' Val returns 0 for an empty or non-numeric entry, so every teacher with a nonzero code is
         ' selected.
-        If Val(T1.Text) = 0 Then strUslov = "{" + "Vaspitac" + "." + "Sifra" + "}" & "<> " + "0"
+        If Val(T1.Text) = 0 Then strUslov = "{Vaspitac.Sifra}<> 0"
         CrystalReportViewer1.ReportSource = objRptPrazanBoravak
         objRptPrazanBoravak.RecordSelectionFormula = strUslov
         CrystalReportViewer1.DisplayGroupTree = False

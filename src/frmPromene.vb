@@ -284,12 +284,12 @@ Public Class frmPromene
     End Sub
 
     Private Sub BrisiZapis()
-        Dim kom As Short
+        Dim Odgovor As Short
 
         If Not vbooZapisPostoji Then Exit Sub
 
-        kom = MsgBox("Da li ste sigurni ?", MsgBoxStyle.YesNo + MsgBoxStyle.Exclamation + MsgBoxStyle.DefaultButton2, "Brisanje promene")
-        If kom = vbNo Then Exit Sub
+        Odgovor = MsgBox("Da li ste sigurni ?", MsgBoxStyle.YesNo + MsgBoxStyle.Exclamation + MsgBoxStyle.DefaultButton2, "Brisanje promene")
+        If Odgovor = vbNo Then Exit Sub
 
         ' Row 0 is the record PrikaziZapis loaded.
         myTable1.Rows(0).Delete()

@@ -29,7 +29,7 @@ Public Class frmRoditelj
 
     Private Sub T1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles T4.KeyDown, T3.KeyDown, T2.KeyDown, T1.KeyDown, T5.KeyDown
 
-        StojiNaTB = CType(sender, TextBox)
+        StojiNaTB = sender
         ImePolja = StojiNaTB.Name
 
         Select Case e.KeyCode
@@ -213,7 +213,7 @@ Public Class frmRoditelj
     End Sub
 
     Private Sub T1_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles T3.Enter, T2.Enter, T4.Enter, T5.Enter, T1.Enter
-        StojiNaTB = CType(sender, TextBox)
+        StojiNaTB = sender
         ' Selecting the whole text lets typing replace the old value.
         StojiNaTB.Select(0, Len(StojiNaTB.Text))
         StojiNaTB.BackColor = Color.Yellow
@@ -242,7 +242,7 @@ Public Class frmRoditelj
     Private Sub T1_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T1.MouseDoubleClick
         '''Otvara se forma za izbor podatka
         vintIndexTB = StojiNaTB
-        StojiNaTB = CType(sender, TextBox)
+        StojiNaTB = sender
         ImePolja = StojiNaTB.Name
         TRAZI(e)
     End Sub

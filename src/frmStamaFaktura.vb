@@ -5,20 +5,20 @@ Public Class frmStamaFaktura
     Private Sub cmdObradi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdObradi.Click
         If CrystalReportViewer1.ReportSource IsNot Nothing Then CrystalReportViewer1.ReportSource.Dispose()
 
-        Dim mu As New rptRobFak1
+        Dim rptIzvestaj As New rptRobFak1
 
-        mu.DataSourceConnections.Item(0).SetConnection(putD, putD, False)
-        ' Nothing compares as zero here, so a blank or non-numeric parent code prints invoices for
-        ' every parent in the period.
-        If Val(T3.Text) > Nothing Then
+        rptIzvestaj.DataSourceConnections.Item(0).SetConnection(putD, putD, False)
+        ' A blank or non-numeric parent code gives 0, which prints invoices for every parent in the
+        ' period.
+        If Val(T3.Text) > 0 Then
             ' Val turns each field into a number, so text such as "ab" becomes 0 rather than
             ' breaking the formula.
             strUslov = "{Obracun.Mesec}= " & Val(Me.T1.Text) & "  and {Obracun.Godina}= " & Val(Me.T2.Text) & "  and {Deca.SifraRoditelja}= " & Val(Me.T3.Text) & ""
         Else
             strUslov = "{Obracun.Mesec}= " & Val(Me.T1.Text) & "  and {Obracun.Godina}= " & Val(Me.T2.Text) & ""
         End If
-        CrystalReportViewer1.ReportSource = mu
-        mu.RecordSelectionFormula = strUslov
+        CrystalReportViewer1.ReportSource = rptIzvestaj
+        rptIzvestaj.RecordSelectionFormula = strUslov
         CrystalReportViewer1.DisplayGroupTree = False
 
     End Sub
@@ -82,7 +82,7 @@ Public Class frmStamaFaktura
                 IzabranaSifra = ""
                 strRedosled = "Prezime"
                 FirmaDod = 90
-                strSQL = "SELECT Sifra, Prezime, Ime" & " FROM Roditelj"
+                strSQL = "SELECT Sifra, Prezime, Ime FROM Roditelj"
                 frmGridF2.ShowDialog()
                 Call PrikaziZapis(CInt(Val(IzabranaSifra)))
         End Select
@@ -93,9 +93,8 @@ Public Class frmStamaFaktura
 
         strSQL = "SELECT * FROM Roditelj WHERE Sifra = " & vvarSifra & ""
         Call CitajTabelu(mytable1, strSQL, " ")
-        ' Compares the row count with zero, so the parent name is shown only when the code was
-        ' found.
-        If BrojRedovaW > Nothing Then
+        ' The parent name is shown only when the code was found.
+        If BrojRedovaW > 0 Then
             Me.T3.Text = IzabranaSifra
             Me.Label4.Text = RedW.Item("Prezime") & "  " & RedW.Item("Ime")
             cmdObradi.Focus()

@@ -3,7 +3,7 @@ Public Class frmStampaBoravak
     Private Sub T1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles T1.KeyDown
         ' The name is read from the box stored on Enter, before sender replaces it.
         ImePolja = StojiNaTB.Name
-        StojiNaTB = DirectCast(sender, TextBox)
+        StojiNaTB = sender
 
         Select Case e.KeyCode
             Case Keys.Enter
@@ -60,7 +60,7 @@ Public Class frmStampaBoravak
     End Sub
 
     Private Sub T1_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles T1.Enter
-        StojiNaTB = DirectCast(sender, TextBox)
+        StojiNaTB = sender
         ' Selecting all lets typing replace the old code.
         StojiNaTB.Select(0, Len(StojiNaTB.Text))
         StojiNaTB.BackColor = Color.Yellow
